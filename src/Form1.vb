@@ -11,7 +11,7 @@ Public Class Form1
             SnipListView1.Items.Clear()
             For Each File As String In My.Computer.FileSystem.GetFiles(snippath)
                 Dim lv As ListViewItem
-                If File.ToLower.Contains(lelz) And File.EndsWith(".snp") Then
+                If IO.Path.GetFileName(File).ToLower.Contains(lelz) And File.EndsWith(".snp") Then
                     lv = SnipListView1.Items.Add(IO.Path.GetFileName(File))
                     lv.SubItems.Add(IO.File.GetLastWriteTime(File))
                     lv.SubItems.Add(IO.File.ReadAllBytes(File).Length & " bytes")
@@ -296,6 +296,11 @@ Public Class Form1
         End Using
     End Sub
 
+    Function PasteBinApi() As String
+        Dim api As String = ini.IniReadValue("Setting", "PastebinApi")
+        Return If(api = "", "https://pastebin.com/api/", api)
+    End Function
+
     Public Function PasteBinUpload(ByVal DevKey As String,
                                     ByVal Code As String,
                                     Optional ByVal Name As String = "Untitled",
@@ -311,7 +316,7 @@ Public Class Form1
                                 "&api_dev_key=" & DevKey &
                                 "&api_option=paste&api_user_key=" & UserKey &
                                 "&api_paste_expire_date=" & Expiry
-        Dim Request = DirectCast(WebRequest.Create("https://pastebin.com/api/api_post.php"),
+        Dim Request = DirectCast(WebRequest.Create(PasteBinApi() & "api_post.php"),
                System.Net.HttpWebRequest)
         Request.KeepAlive = True
         Request.Method = "POST"
@@ -336,7 +341,7 @@ Public Class Form1
             Dim Data As String = "&api_user_name=" & UserName &
                                  "&api_user_password=" & WebUtility.UrlEncode(Password) &
                                  "&api_dev_key=" & DevKey
-            Dim Request = DirectCast(WebRequest.Create("https://pastebin.com/api/api_login.php"),
+            Dim Request = DirectCast(WebRequest.Create(PasteBinApi() & "api_login.php"),
                 System.Net.HttpWebRequest)
             Request.Method = "POST"
             Request.ContentType = "application/x-www-form-urlencoded"
