@@ -321,12 +321,35 @@ End Class
 
 Public Class NSContextMenu
     Inherits ContextMenuStrip
+    Implements IMessageFilter
 
     Public Sub New()
         Renderer = New NSMenuRenderer()
         BackColor = Back
         ForeColor = Color.White
+        Application.AddMessageFilter(Me)
     End Sub
+
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        Application.RemoveMessageFilter(Me)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    ' Mono hands no key to a control's ContextMenuStrip: the shortcut keys of its items are done here.
+    Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+        Const WM_KEYDOWN As Integer = &H100, WM_SYSKEYDOWN As Integer = &H104
+        If m.Msg <> WM_KEYDOWN AndAlso m.Msg <> WM_SYSKEYDOWN Then Return False
+        Dim target = Control.FromHandle(m.HWnd)
+        If target Is Nothing OrElse target.ContextMenuStrip IsNot Me Then Return False
+        Dim pressed = CType(m.WParam.ToInt32(), Keys) Or Control.ModifierKeys
+        For Each item In Items.OfType(Of ToolStripMenuItem)()
+            If item.ShortcutKeys = pressed AndAlso item.Enabled Then
+                item.PerformClick()
+                Return True
+            End If
+        Next
+        Return False
+    End Function
 
     Private Class NSMenuRenderer
         Inherits ToolStripProfessionalRenderer

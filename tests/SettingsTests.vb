@@ -88,13 +88,14 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub Refresh_relists_and_find_lists_the_names_holding_the_text_in_any_case()
+    Public Sub Refresh_by_F5_relists_and_find_lists_the_names_holding_the_text_in_any_case()
         OnUIThread(
             Sub()
                 Dim path = Folder("[VB.NET] Hello World.snp", "x", "[C#] Other.snp", "y")
                 Dim form = Started(path)
                 File.WriteAllText(IO.Path.Combine(path, "[SQL] Hello Query.snp"), encryption.RC2_Encrypt("z", "Snippets Manager"))
-                form.RefreshListToolStripMenuItem.PerformClick()
+                Dim f5 = Message.Create(form.SnipListView1.Handle, &H100, New IntPtr(Keys.F5), IntPtr.Zero)
+                Assert.True(CType(form.NsContextMenu1, IMessageFilter).PreFilterMessage(f5))
                 Assert.Equal(3, form.SnipListView1.Items.Count)
                 Answering(Sub() form.FindToolStripMenuItem.PerformClick(), "HELLO")
                 Assert.Equal({"[SQL] Hello Query.snp", "[VB.NET] Hello World.snp"}, Names(form.SnipListView1))

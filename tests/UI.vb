@@ -29,8 +29,9 @@ Public Module UI
                 End Try
             End Sub)
         thread.SetApartmentState(Threading.ApartmentState.STA)
+        thread.IsBackground = True
         thread.Start()
-        thread.Join()
+        If Not thread.Join(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("A dialog was left open")
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -44,7 +45,7 @@ Public Module UI
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick,
                 Sub()
-                    Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f))
+                    Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not f.InvokeRequired AndAlso Not answered.Contains(f))
                     If dialog Is Nothing OrElse queue.Count = 0 Then Exit Sub
                     Dim answer = queue.Dequeue()
                     If Not TypeOf answer Is Action(Of Form) Then answered.Add(dialog)
