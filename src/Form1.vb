@@ -221,7 +221,7 @@ Public Class Form1
         totalsize = totalsize & " Bytes (" & (totalsize / 1024).ToString.Split(".")(0) & " KiloBytes)"
         If SnipListView1.SelectedItems.Count = 0 Then
             Dim MyDir As String = snippath
-            Dim FileCount As Integer = IO.Directory.GetFiles(MyDir).Length
+            Dim FileCount As Integer = IO.Directory.GetFiles(MyDir, "*.snp").Length
             Dim FolderSize As String = CStr(My.Computer.FileSystem.GetFiles(MyDir, FileIO.SearchOption.SearchAllSubDirectories).Select(Function(strFile) New IO.FileInfo(strFile).Length).Sum())
             Dim fc As String = Nothing
             fc &= String.Format("{0} Snippets Saved on Computer", FileCount)

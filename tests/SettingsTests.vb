@@ -162,8 +162,9 @@ Public Class SettingsTests
         OnUIThread(
             Sub()
                 Dim path = Folder("[C#] A.snp", "int a;", "[C#] B.snp", "int bb;")
-                Dim form = Started(path)
                 Dim total = Directory.GetFiles(path).Sum(Function(f) New FileInfo(f).Length)
+                File.WriteAllText(IO.Path.Combine(path, "notes.txt"), "not a snippet")
+                Dim form = Started(path)
                 Answering(Sub() form.PropertiesToolStripMenuItem.PerformClick(), DialogResult.OK)
                 Assert.Contains("2 Snippets Saved on Computer", Messages.Single())
                 Assert.Contains("Snippet Folder Size : " & total & " Bytes", Messages.Single())
