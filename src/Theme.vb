@@ -1,5 +1,3 @@
-Imports System.Drawing.Drawing2D
-
 ' The NS theme: the controls that the forms are built from, drawn in the forms' dark colours.
 
 Public Structure Bloom
@@ -298,9 +296,6 @@ Public Class NSTabControl
 
     Public Sub New()
         DrawMode = TabDrawMode.OwnerDrawFixed
-        Alignment = TabAlignment.Left
-        SizeMode = TabSizeMode.Fixed
-        ItemSize = New Size(28, 115)
     End Sub
 
     Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)

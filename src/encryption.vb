@@ -1,5 +1,3 @@
-Imports System.Security.Cryptography
-
 ' The snippets' file format: UTF-8 text encrypted with RC2 under the MD5 hash of the key string, as Base64.
 Module encryption
     Private Function RC2_Provider(key As String) As RC2CryptoServiceProvider

@@ -1,5 +1,3 @@
-Imports System.Net
-
 ' Job 11 against the Pastebin stand-in of stubs/Pastebin, started here with one account.
 Public Class PastebinTests
     Implements IDisposable

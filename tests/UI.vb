@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Drives the program's forms as a user does: on their own UI thread, answering the modal dialogs they open.
