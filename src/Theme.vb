@@ -69,9 +69,10 @@ Public Class NSTheme
 
     Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
         MyBase.OnMouseDown(e)
-        If e.Button <> MouseButtons.Left OrElse FindForm() Is Nothing Then Exit Sub
+        Dim form = FindForm()
+        If e.Button <> MouseButtons.Left OrElse form Is Nothing Then Exit Sub
         If InGrip(e.Location) Then
-            sizeFrom = New Size(FindForm.Width - e.X, FindForm.Height - e.Y)
+            sizeFrom = New Size(form.Width - e.X, form.Height - e.Y)
         ElseIf Movable AndAlso e.Y < TitleHeight Then
             dragFrom = e.Location
         End If

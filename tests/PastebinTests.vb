@@ -21,9 +21,7 @@ Public Class PastebinTests
     End Sub
 
     Private Function Start(path As String) As Form1
-        Settings("[Setting]", "DirPath=" & path, "PastebinApi=" & api, "[Login]", "UserName=alice", "Pass=secret")
-        Program.Form1.Show()
-        Return Program.Form1
+        Return Started(path, "PastebinApi=" & api, "[Login]", "UserName=alice", "Pass=secret")
     End Function
 
     <Fact>

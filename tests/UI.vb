@@ -103,9 +103,10 @@ Public Module UI
         Return path
     End Function
 
-    ' The program started with the settings file naming this folder: Form1 as the program loads it.
-    Public Function Started(path As String) As Form1
-        Settings("[Setting]", "DirPath=" & path)
+    ' The program started with the settings file naming this folder, and any further lines of its
+    ' [Setting] section and after: Form1 as the program loads it.
+    Public Function Started(path As String, ParamArray more As String()) As Form1
+        Settings({"[Setting]", "DirPath=" & path}.Concat(more).ToArray())
         Program.Form1.Show()
         Return Program.Form1
     End Function
