@@ -35,7 +35,7 @@ Public Class Form3
     End Sub
 
     Private Sub NsButton2_Click(sender As Object, e As EventArgs) Handles NsButton2.Click
-        Hide()
+        Close()
     End Sub
 
     Private Sub NsButton1_Click(sender As Object, e As EventArgs) Handles NsButton1.Click

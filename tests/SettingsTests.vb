@@ -58,6 +58,7 @@ Public Class SettingsTests
                     End Sub)
                 Dim cancel As New Action(Of Form)(Sub(dialog) Click(CType(dialog, Form3).NsButton2))
                 Answering(Sub() form.NewToolStripMenuItem.PerformClick(), fill("C#", "Class", "Greeter", ""), cancel)
+                Assert.True(form.Enabled)
                 Answering(Sub() form.NewToolStripMenuItem.PerformClick(), fill("C#", "Class", "", "class A {}"), cancel)
                 Assert.Empty(Directory.GetFiles(path))
                 Answering(Sub() form.NewToolStripMenuItem.PerformClick(), fill("C#", "Class", "Greeter", "class Greeter {}"), DialogResult.OK)
