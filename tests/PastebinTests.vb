@@ -2,7 +2,7 @@
 Public Class PastebinTests
     Implements IDisposable
 
-    Private ReadOnly service As Process
+    Private ReadOnly service As Diagnostics.Process
     Private ReadOnly api As String
 
     Public Sub New()
@@ -11,7 +11,7 @@ Public Class PastebinTests
         Dim port = CType(free.LocalEndpoint, IPEndPoint).Port
         free.Stop()
         Dim stub = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Pastebin.exe")
-        service = Process.Start(New ProcessStartInfo("mono", """" & stub & """ " & port & " alice:secret") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        service = Diagnostics.Process.Start(New ProcessStartInfo("mono", """" & stub & """ " & port & " alice:secret") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         service.StandardOutput.ReadLine()
         api = "http://127.0.0.1:" & port & "/api/"
     End Sub
@@ -71,5 +71,39 @@ Public Class PastebinTests
                     Assert.Contains("Snippet Path : " & item.Text & vbNewLine & "Pastebin Link : " & item.SubItems(1).Text, logged)
                 Next
             End Sub)
+    End Sub
+
+    ' Visit Link (job 11) and a Credits link (job 12) hand their address to xdg-open, here one that records it.
+    <Fact>
+    Public Sub Links_are_handed_to_xdg_open_and_the_program_goes_on()
+        Dim bin = Folder()
+        Dim opened = IO.Path.Combine(bin, "opened")
+        File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & opened & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & IO.Path.Combine(bin, "xdg-open")).WaitForExit()
+        Dim path = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & IO.Path.PathSeparator & path)
+        Dim handed = Function(count As Integer)
+                         Dim waited = Stopwatch.StartNew()
+                         Do Until File.Exists(opened) AndAlso File.ReadAllLines(opened).Length >= count OrElse waited.Elapsed.TotalSeconds > 10
+                             Threading.Thread.Sleep(50)
+                         Loop
+                         Return File.ReadAllLines(opened)
+                     End Function
+        Try
+            OnUIThread(
+                Sub()
+                    Dim form = Start(Folder())
+                    form.NsTabControl1.SelectedTab = form.TabPage2
+                    form.ListView1.Items.Add("a.snp").SubItems.Add("http://localhost/abc")
+                    form.ListView1.Items(0).Selected = True
+                    form.VisitLinkToolStripMenuItem.PerformClick()
+                    Assert.Equal({"http://localhost/abc"}, handed(1))
+                    GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.LinkLabel1, {New LinkLabelLinkClickedEventArgs(form.LinkLabel1.Links(0))})
+                    Assert.Equal({"http://localhost/abc", "http://alexmorgan.example/"}, handed(2))
+                    Assert.True(form.Visible)
+                End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
     End Sub
 End Class
