@@ -47,14 +47,14 @@ Public Class Form1
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         snippath = ini.IniReadValue("Setting", "DirPath")
         NsTextBox2.Text = ini.IniReadValue("Login", "UserName")
-        NsTextBox3.Text = ini.IniReadValue("Login", "Pass")
+        NsTextBox3.Text = encryption.DPAPI_Unprotect(ini.IniReadValue("Login", "Pass"))
         If snippath = Nothing Then
             NsTabControl1.SelectedTab = TabPage4
         Else
             refreshitem()
             NsTextBox1.Text = snippath
             NsTextBox2.Text = ini.IniReadValue("Login", "UserName")
-            NsTextBox3.Text = ini.IniReadValue("Login", "Pass")
+            NsTextBox3.Text = encryption.DPAPI_Unprotect(ini.IniReadValue("Login", "Pass"))
         End If
         If snippath.EndsWith("\") = False Then
             snippath = snippath & "\"
@@ -147,9 +147,9 @@ Public Class Form1
         Else
             Try
                 ini.IniWriteValue("Login", "UserName", NsTextBox2.Text)
-                ini.IniWriteValue("Login", "Pass", NsTextBox3.Text)
+                ini.IniWriteValue("Login", "Pass", encryption.DPAPI_Protect(NsTextBox3.Text))
                 NsTextBox2.Text = ini.IniReadValue("Login", "UserName")
-                NsTextBox3.Text = ini.IniReadValue("Login", "Pass")
+                NsTextBox3.Text = encryption.DPAPI_Unprotect(ini.IniReadValue("Login", "Pass"))
                 MsgBox("Login Auth Saved!", MsgBoxStyle.Information, NsTheme1.Text)
             Catch ex As Exception
                 MsgBox("Unable to Save Setting!", MsgBoxStyle.Critical, NsTheme1.Text)
@@ -312,7 +312,7 @@ Public Class Form1
         Dim Data As String = "&api_paste_private=" & PasteBin_Priv &
                                 "&api_paste_format=" & Format &
                                 "&api_paste_code=" & WebUtility.UrlEncode(Code) &
-                                "&api_paste_name=" & Name &
+                                "&api_paste_name=" & WebUtility.UrlEncode(Name) &
                                 "&api_dev_key=" & DevKey &
                                 "&api_option=paste&api_user_key=" & UserKey &
                                 "&api_paste_expire_date=" & Expiry
@@ -409,7 +409,7 @@ Public Class Form1
     End Sub
 
     Private Sub ListView1_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDoubleClick
-        If ListView1.SelectedItems.Count > 0 Then
+        If ListView1.SelectedItems.Count > 0 AndAlso ListView1.SelectedItems(0).SubItems.Count > 1 Then
             Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)
         End If
     End Sub
@@ -419,13 +419,13 @@ Public Class Form1
     End Sub
 
     Private Sub VisitLinkToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles VisitLinkToolStripMenuItem.Click
-        If ListView1.SelectedItems.Count > 0 Then
+        If ListView1.SelectedItems.Count > 0 AndAlso ListView1.SelectedItems(0).SubItems.Count > 1 Then
             Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)
         End If
     End Sub
 
     Private Sub CopyLinkToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CopyLinkToolStripMenuItem.Click
-        If ListView1.SelectedItems.Count > 0 Then
+        If ListView1.SelectedItems.Count > 0 AndAlso ListView1.SelectedItems(0).SubItems.Count > 1 Then
             Clipboard.SetText(ListView1.SelectedItems(0).SubItems(1).Text)
         End If
     End Sub
@@ -439,7 +439,7 @@ Public Class Form1
                 Using chk As New System.IO.StreamWriter(sfd.FileName)
                     For Each item As ListViewItem In ListView1.Items
                         Dim Snipath As String = item.SubItems(0).Text
-                        Dim Pblink As String = item.SubItems(1).Text
+                        Dim Pblink As String = If(item.SubItems.Count > 1, item.SubItems(1).Text, "")
                         chk.WriteLine("Snippet Path : " & Snipath & vbNewLine & "Pastebin Link : " & Pblink & vbNewLine)
                     Next
                     chk.Close()

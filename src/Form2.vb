@@ -17,6 +17,7 @@ Public Class Form2
 
             Catch ex As Exception
                 MsgBox("Unable to Save Edit!", MsgBoxStyle.Critical, Form1.NsTheme1.Text)
+                Exit Sub
             End Try
 
         Else
@@ -52,9 +53,11 @@ Public Class Form2
             nstextbox1.Language = Language.Custom
         End If
         Try
-            Clipboard.SetText(nstextbox1.Text)
+            Dim edited As Boolean = NsButton1.Visible
+            Dim code As String = nstextbox1.Text
             nstextbox1.Text = ""
-            nstextbox1.Text = Clipboard.GetText
+            nstextbox1.Text = code
+            NsButton1.Visible = edited
         Catch ex As Exception
 
         End Try

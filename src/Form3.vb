@@ -26,9 +26,9 @@ Public Class Form3
         End If
 
         Try
-            Clipboard.SetText(nstextbox1.Text)
+            Dim code As String = nstextbox1.Text
             nstextbox1.Text = ""
-            nstextbox1.Text = Clipboard.GetText()
+            nstextbox1.Text = code
         Catch ex As Exception
 
         End Try

@@ -22,4 +22,18 @@ Module encryption
             Return System.Text.Encoding.UTF8.GetString(decryptor.TransformFinalBlock(buffer, 0, buffer.Length))
         End Using
     End Function
+
+    ' The Pastebin password in the settings file: protected for the current user (DPAPI), as Base64.
+    Public Function DPAPI_Protect(input As String) As String
+        Return Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(input), Nothing, DataProtectionScope.CurrentUser))
+    End Function
+
+    ' A value that it can't unprotect is one saved in plain text before, and is read as it stands.
+    Public Function DPAPI_Unprotect(input As String) As String
+        Try
+            Return System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(input), Nothing, DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            Return input
+        End Try
+    End Function
 End Module

@@ -14,6 +14,12 @@ Public Class EditorTests
                 Assert.Equal("C#", viewer.NsComboBox1.SelectedItem)
                 Assert.Equal(FastColoredTextBoxNS.Language.CSharp, viewer.nstextbox1.Language)
                 Assert.False(viewer.NsButton1.Visible)
+                Clipboard.SetText("copied")
+                viewer.NsComboBox1.SelectedItem = "Other"
+                Assert.Equal(FastColoredTextBoxNS.Language.Custom, viewer.nstextbox1.Language)
+                Assert.Equal("class Hello {}", viewer.nstextbox1.Text)
+                Assert.False(viewer.NsButton1.Visible)
+                Assert.Equal("copied", Clipboard.GetText())
                 viewer.nstextbox1.Text = "class Hello { int x; }"
                 Assert.True(viewer.NsButton1.Visible)
                 Answering(Sub() Click(viewer.NsButton1), DialogResult.Yes, DialogResult.OK)

@@ -64,16 +64,19 @@ Public Class PastebinTests
                     Click(form.NsButton6)
                     Assert.Equal({"[C#] A.snp", "[PHP] B.snp"}.Select(Function(n) File.ReadAllText(IO.Path.Combine(path, n))), links())
                 End Using
+                form.ListView1.Items.Add("c.snp")
                 Dim log = IO.Path.Combine(path, "log.txt")
                 Answering(Sub() form.ExportLogToolStripMenuItem.PerformClick(), log)
                 Dim logged = File.ReadAllText(log)
-                For Each item As ListViewItem In form.ListView1.Items
+                For Each item As ListViewItem In form.ListView1.Items.Cast(Of ListViewItem)().Take(2)
                     Assert.Contains("Snippet Path : " & item.Text & vbNewLine & "Pastebin Link : " & item.SubItems(1).Text, logged)
                 Next
+                Assert.Contains("Snippet Path : c.snp" & vbNewLine & "Pastebin Link : " & vbNewLine, logged)
             End Sub)
     End Sub
 
-    ' Visit Link (job 11) and a Credits link (job 12) hand their address to xdg-open, here one that records it.
+    ' Visit Link (job 11) and a Credits link (job 12) hand their address to xdg-open, here one that records it;
+' a double-click on a row not uploaded yet hands nothing.
     <Fact>
     Public Sub Links_are_handed_to_xdg_open_and_the_program_goes_on()
         Dim bin = Folder()
@@ -98,6 +101,9 @@ Public Class PastebinTests
                     form.ListView1.Items(0).Selected = True
                     form.VisitLinkToolStripMenuItem.PerformClick()
                     Assert.Equal({"http://localhost/abc"}, handed(1))
+                    form.ListView1.Items.Add("b.snp").Selected = True
+                    form.ListView1.Items(0).Selected = False
+                    GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.ListView1, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
                     GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.LinkLabel1, {New LinkLabelLinkClickedEventArgs(form.LinkLabel1.Links(0))})
                     Assert.Equal({"http://localhost/abc", "http://alexmorgan.example/"}, handed(2))
                     Assert.True(form.Visible)

@@ -34,6 +34,7 @@ Public Class SettingsTests
                 form.NsTextBox3.Text = "secret"
                 Answering(Sub() Click(form.NsButton3), DialogResult.OK)
                 Assert.Equal({"Login Auth Saved!"}, Messages)
+                Assert.DoesNotContain("secret", File.ReadAllText(New IniRW.IniFile().path))
                 form.Dispose()
                 Program.Form1.Show()
                 Assert.Equal("alice", Program.Form1.NsTextBox2.Text)
@@ -72,7 +73,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub Category_list_follows_the_language()
+    Public Sub Category_list_follows_the_language_and_the_colouring_leaves_the_clipboard()
         OnUIThread(
             Sub()
                 Started(Folder())
@@ -83,6 +84,12 @@ Public Class SettingsTests
                         Assert.Equal({"none", "Snip", "Full Code", "Command"}, newSnippet.NsComboBox2.Items.Cast(Of String)())
                         newSnippet.NsComboBox3.SelectedItem = "HTML"
                         Assert.Contains("Design", newSnippet.NsComboBox2.Items.Cast(Of String)())
+                        Clipboard.SetText("copied")
+                        newSnippet.nstextbox1.Text = "SELECT 1"
+                        newSnippet.NsComboBox1.SelectedItem = "SQL"
+                        Assert.Equal(FastColoredTextBoxNS.Language.SQL, newSnippet.nstextbox1.Language)
+                        Assert.Equal("SELECT 1", newSnippet.nstextbox1.Text)
+                        Assert.Equal("copied", Clipboard.GetText())
                         Click(newSnippet.NsButton2)
                     End Sub))
             End Sub)
