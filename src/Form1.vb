@@ -6,12 +6,12 @@ Imports System.Text
 Public Class Form1
     Dim snippath As String
     Dim ini As New IniFile
-    Sub findz(lelz As String)
+    Sub finditem(keyword As String)
         Try
             SnipListView1.Items.Clear()
             For Each File As String In My.Computer.FileSystem.GetFiles(snippath)
                 Dim lv As ListViewItem
-                If IO.Path.GetFileName(File).ToLower.Contains(lelz) And File.EndsWith(".snp") Then
+                If IO.Path.GetFileName(File).ToLower.Contains(keyword) And File.EndsWith(".snp") Then
                     lv = SnipListView1.Items.Add(IO.Path.GetFileName(File))
                     lv.SubItems.Add(IO.File.GetLastWriteTime(File))
                     lv.SubItems.Add(IO.File.ReadAllBytes(File).Length & " bytes")
@@ -72,8 +72,8 @@ Public Class Form1
         Form2.Show()
         Dim snipcontent As String
         For i As Integer = 0 To SnipListView1.SelectedItems.Count - 1
-            Using xwrite As New StreamReader(snippath & SnipListView1.SelectedItems(i).Text)
-                snipcontent = encryption.RC2_Decrypt(xwrite.ReadToEnd, "Snippets Manager")
+            Using reader As New StreamReader(snippath & SnipListView1.SelectedItems(i).Text)
+                snipcontent = encryption.RC2_Decrypt(reader.ReadToEnd, "Snippets Manager")
                 Form2.nstextbox1.Text = snipcontent
                 Form2.NsTheme1.Text = "Viewing | " & IO.Path.GetFileNameWithoutExtension(snippath & SnipListView1.SelectedItems(i).Text) & ".snp"
                 Form2.NsGroupBox1.Title = "Snippet | " & IO.Path.GetFileNameWithoutExtension(snippath & SnipListView1.SelectedItems(i).Text) & ".snp"
@@ -91,7 +91,7 @@ Public Class Form1
                 Else
                     Form2.NsComboBox1.SelectedIndex = 5
                 End If
-                xwrite.Dispose()
+                reader.Dispose()
                 Form2.NsButton1.Visible = False
             End Using
         Next
@@ -185,11 +185,11 @@ Public Class Form1
     Private Sub RenameSnippetToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RenameSnippetToolStripMenuItem.Click
         If SnipListView1.SelectedItems.Count = 0 Then Exit Sub
         Dim newsnipp As String
-        Dim inputman As String = ""
+        Dim oldname As String = ""
         For i = 0 To SnipListView1.SelectedItems.Count - 1
-            inputman = SnipListView1.SelectedItems(i).Text.Replace(".snp", "")
+            oldname = SnipListView1.SelectedItems(i).Text.Replace(".snp", "")
         Next
-        newsnipp = InputBox("Type New Name", "Rename Snippet", inputman)
+        newsnipp = InputBox("Type New Name", "Rename Snippet", oldname)
         If newsnipp = "" Then Exit Sub
         Dim msgg As DialogResult
         msgg = MessageBox.Show("Continue Rename?", "Warning!", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -208,7 +208,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub ListView1_DoubleClick(sender As Object, e As System.EventArgs) Handles SnipListView1.DoubleClick
+    Private Sub SnipListView1_DoubleClick(sender As Object, e As System.EventArgs) Handles SnipListView1.DoubleClick
         ViewSnippetToolStripMenuItem.PerformClick()
     End Sub
 
@@ -244,7 +244,7 @@ Public Class Form1
             Exit Sub
         Else
             ShouldFind = ShouldFind.ToLower
-            findz(ShouldFind)
+            finditem(ShouldFind)
         End If
     End Sub
 
@@ -260,13 +260,13 @@ Public Class Form1
                 sfd.FileName = SnipListView1.SelectedItems(i).Text
                 sfd.FileName = sfd.FileName.Replace(".snp", vbNullString)
                 If sfd.ShowDialog = DialogResult.OK Then
-                    Using xwrite As New StreamReader(snippath & SnipListView1.SelectedItems(i).Text)
-                        Using chk As New StreamWriter(sfd.FileName)
-                            Dim snipcontent As String = encryption.RC2_Decrypt(xwrite.ReadToEnd, "Snippets Manager")
-                            chk.Write(snipcontent)
-                            chk.Dispose()
+                    Using reader As New StreamReader(snippath & SnipListView1.SelectedItems(i).Text)
+                        Using writer As New StreamWriter(sfd.FileName)
+                            Dim snipcontent As String = encryption.RC2_Decrypt(reader.ReadToEnd, "Snippets Manager")
+                            writer.Write(snipcontent)
+                            writer.Dispose()
                         End Using
-                        xwrite.Dispose()
+                        reader.Dispose()
                     End Using
                 End If
             Next
@@ -274,14 +274,14 @@ Public Class Form1
     End Sub
     Private Sub ExportSnippetToTXTToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ExportSnippetToTXTToolStripMenuItem.Click
         If SnipListView1.Items.Count < 1 Then Exit Sub
-        Dim content As String = Nothing, filename As String = Nothing
+        Dim snipname As String = Nothing, filename As String = Nothing
         Using fbd As New FolderBrowserDialog
             If fbd.ShowDialog = DialogResult.OK Then
                 Try
                     For i As Integer = 0 To SnipListView1.Items.Count - 1
-                        content = SnipListView1.Items(i).Text
-                        Using reader As New StreamReader(snippath & content)
-                            filename = content.Replace(".snp", ".txt")
+                        snipname = SnipListView1.Items(i).Text
+                        Using reader As New StreamReader(snippath & snipname)
+                            filename = snipname.Replace(".snp", ".txt")
                             Using writer As New StreamWriter(fbd.SelectedPath & "\" & filename)
                                 Dim snipcontent As String = encryption.RC2_Decrypt(reader.ReadToEnd, "Snippets Manager")
                                 writer.Write(snipcontent)
@@ -392,7 +392,7 @@ Public Class Form1
         BackgroundWorker1_DoWork(Nothing, Nothing)
     End Sub
 
-    Private Sub NsButton5_Click_1(sender As System.Object, e As System.EventArgs) Handles NsButton5.Click
+    Private Sub NsButton5_Click(sender As System.Object, e As System.EventArgs) Handles NsButton5.Click
         If NsTextBox2.Text = Nothing Then
             MsgBox("Please input your Pastebin Username!", MsgBoxStyle.Critical, NsTheme1.Text)
             Exit Sub
@@ -436,13 +436,13 @@ Public Class Form1
             sfd.Title = "Save"
             sfd.Filter = "Text Files|*.txt|All Files|*.*"
             If sfd.ShowDialog = DialogResult.OK Then
-                Using chk As New System.IO.StreamWriter(sfd.FileName)
+                Using writer As New System.IO.StreamWriter(sfd.FileName)
                     For Each item As ListViewItem In ListView1.Items
                         Dim Snipath As String = item.SubItems(0).Text
                         Dim Pblink As String = If(item.SubItems.Count > 1, item.SubItems(1).Text, "")
-                        chk.WriteLine("Snippet Path : " & Snipath & vbNewLine & "Pastebin Link : " & Pblink & vbNewLine)
+                        writer.WriteLine("Snippet Path : " & Snipath & vbNewLine & "Pastebin Link : " & Pblink & vbNewLine)
                     Next
-                    chk.Close()
+                    writer.Close()
                 End Using
             End If
         End Using
@@ -473,15 +473,15 @@ Public Class Form1
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         If Panel1.Location.Y > -285 Then
-            Dim MyDir As New Point
-            MyDir.Y = Panel1.Location.Y - 2
-            MyDir.X = Panel1.Location.X
-            Panel1.Location = MyDir
+            Dim position As New Point
+            position.Y = Panel1.Location.Y - 2
+            position.X = Panel1.Location.X
+            Panel1.Location = position
         Else
-            Dim MyDir As New Point
-            MyDir.Y = 400
-            MyDir.X = 3
-            Panel1.Location = MyDir
+            Dim position As New Point
+            position.Y = 400
+            position.X = 3
+            Panel1.Location = position
         End If
     End Sub
 
@@ -496,9 +496,9 @@ Public Class Form1
     End Sub
 
     Private Sub TabPage3_Enter(sender As Object, e As System.EventArgs) Handles TabPage3.Enter
-        Dim MyDir As New Point
-        MyDir.Y = 400
-        MyDir.X = 3
-        Panel1.Location = MyDir
+        Dim position As New Point
+        position.Y = 400
+        position.X = 3
+        Panel1.Location = position
     End Sub
 End Class
