@@ -220,12 +220,8 @@ Public Class Form1
         Next
         totalsize = totalsize & " Bytes (" & (totalsize / 1024).ToString.Split(".")(0) & " KiloBytes)"
         If SnipListView1.SelectedItems.Count = 0 Then
-            Dim MyDir As String = snippath
-            Dim FileCount As Integer = IO.Directory.GetFiles(MyDir, "*.snp").Length
-            Dim FolderSize As String = CStr(My.Computer.FileSystem.GetFiles(MyDir, FileIO.SearchOption.SearchAllSubDirectories).Select(Function(strFile) New IO.FileInfo(strFile).Length).Sum())
-            Dim fc As String = Nothing
-            fc &= String.Format("{0} Snippets Saved on Computer", FileCount)
-            MsgBox("Snippets Manager v2 Properties" & vbNewLine & fc.ToString & vbNewLine &
+            Dim FileCount As Integer = IO.Directory.GetFiles(snippath, "*.snp").Length
+            MsgBox("Snippets Manager v2 Properties" & vbNewLine & String.Format("{0} Snippets Saved on Computer", FileCount) & vbNewLine &
                    "Snippet Folder Size : " & totalsize, MsgBoxStyle.Information, NsTheme1.Text)
         Else
             For i As Integer = 0 To SnipListView1.SelectedItems.Count - 1
@@ -369,9 +365,7 @@ Public Class Form1
                 If NsComboBox3.SelectedIndex = 0 Then
 
                 Else
-                    Dim xBin = My.Computer.FileSystem.ReadAllText(ListView1.Items(i).Text)
-                    Dim DeCode = encryption.RC2_Decrypt(xBin, "Snippets Manager")
-                    SnipCode = DeCode
+                    SnipCode = encryption.RC2_Decrypt(SnipCode, "Snippets Manager")
                 End If
                 Dim link = PasteBinUpload("YOUR_PASTEBIN_DEV_KEY", SnipCode, System.IO.Path.GetFileNameWithoutExtension(ListView1.Items(i).Text), Choose(NsComboBox1.SelectedIndex + 1, "4cs", "6502acme", "6502kickass", "6502tasm", "abap", "actionscript", "actionscript3", "ada", "algol68", "apache", "applescript", "apt_sources", "asm", "asp", "autoconf", "autohotkey", "autoit", "avisynth", "awk", "bascomavr", "bash", "basic4gl", "bibtex", "blitzbasic", "bnf", "boo", "bf", "c", "c_mac", "cil", "csharp", "cpp", "cpp-qt", "c_loadrunner", "caddcl", "cadlisp", "cfdg", "chaiscript", "clojure", "klonec", "klonecpp", "cmake", "cobol", "coffeescript", "cfm", "css", "cuesheet", "d", "dcs", "delphi", "oxygene", "diff", "div", "dos", "dot", "e", "ecmascript", "eiffel", "email", "epc", "erlang", "fsharp", "falcon", "fo", "f1", "fortran", "freebasic", "freeswitch", "gambas", "gml", "gdb", "genero", "genie", "gettext", "go", "groovy", "gwbasic", "haskell", "hicest", "hq9plus", "html4strict", "html5", "icon", "idl", "ini", "inno", "intercal", "io", "j", "java", "java5", "javascript", "jquery", "kixtart", "latex", "lb", "lsl2", "lisp", "llvm", "locobasic", "logtalk", "lolcode", "lotusformulas", "lotusscript", "lscript", "lua", "m68k", "magiksf", "make", "mapbasic", "matlab", "mirc", "mmix", "modula2", "modula3", "68000devpac", "mpasm", "mxml", "mysql", "newlisp", "text", "nsis", "oberon2", "objeck", "objc", "ocaml-brief", "ocaml", "pf", "glsl", "oobas", "oracle11", "oracle8", "oz", "pascal", "pawn", "pcre", "per", "perl", "perl6", "php", "php-brief", "pic16", "pike", "pixelbender", "plsql", "postgresql", "povray", "powershell", "powerbuilder", "proftpd", "progress", "prolog", "properties", "providex", "purebasic", "pycon", "python", "q", "qbasic", "rsplus", "rails", "rebol", "reg", "robots", "rpmspec", "ruby", "gnuplot", "sas", "scala", "scheme", "scilab", "sdlbasic", "smalltalk", "smarty", "sql", "systemverilog", "tsql", "tcl", "teraterm", "thinbasic", "typoscript", "unicon", "uscript", "vala", "vbnet", "verilog", "vhdl", "vim", "visualprolog", "vb", "visualfoxpro", "whitespace", "whois", "winbatch", "xbasic", "xml", "xorg_conf", "xpp", "yaml", "z80", "zxbasic"),
                                          If(NsRadioButton1.Checked, 0, 1),

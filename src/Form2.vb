@@ -5,14 +5,12 @@ Imports System.IO
 
 
 Public Class Form2
-    Dim tmp1 As String
 
     Public Sub save_edit()
         Dim editrez As DialogResult = MessageBox.Show("Save Edit?", "Warning!", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If editrez = DialogResult.Yes Then
             Try
-                tmp1 = encryption.RC2_Encrypt(nstextbox1.Text, "Snippets Manager")
-                IO.File.WriteAllText(NsGroupBox1.SubTitle.ToString, tmp1)
+                IO.File.WriteAllText(NsGroupBox1.SubTitle, encryption.RC2_Encrypt(nstextbox1.Text, "Snippets Manager"))
                 MsgBox("Snippet Saved!", MsgBoxStyle.Information, Form1.NsTheme1.Text)
 
             Catch ex As Exception

@@ -2,8 +2,7 @@ Imports System.IO
 
 Public Class Form3
     Dim ini As New IniRW.IniFile
-    Dim temp1 As String
-    Dim snippath As Object
+    Dim snippath As String
 
     Private Sub NsComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles NsComboBox1.SelectedIndexChanged
         If NsComboBox1.SelectedItem = "VB.NET" Then
@@ -59,9 +58,7 @@ Public Class Form3
 
 
                 Try
-                    temp1 = encryption.RC2_Encrypt(nstextbox1.Text, "Snippets Manager")
-
-                    writer.Write(temp1)
+                    writer.Write(encryption.RC2_Encrypt(nstextbox1.Text, "Snippets Manager"))
 
                     writer.Close()
                     MsgBox("Snipped Saved!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Form1.NsTheme1.Text)
