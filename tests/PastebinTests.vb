@@ -1,4 +1,4 @@
-' Job 11 against the Pastebin stand-in of stubs/Pastebin, started here with one account.
+' The Pastebin uploader against the Pastebin stand-in of stubs/Pastebin, started here with one account.
 Public Class PastebinTests
     Implements IDisposable
 
@@ -75,7 +75,7 @@ Public Class PastebinTests
             End Sub)
     End Sub
 
-    ' Visit Link (job 11) and a Credits link (job 12) hand their address to xdg-open, here one that records it;
+    ' Visit Link and a Credits link hand their address to xdg-open, here one that records it;
 ' a double-click on a row not uploaded yet hands nothing.
     <Fact>
     Public Sub Links_are_handed_to_xdg_open_and_the_program_goes_on()

@@ -39,7 +39,7 @@ Module Program
         Loop
     End Sub
 
-    ' Form fields as the program sends them: name and user name are not URL-encoded, so only '&' and '=' split.
+    ' Form fields as the program sends them: the user name is not URL-encoded, so only '&' and '=' split.
     Private Function Fields(body As String) As Dictionary(Of String, String)
         Dim result As New Dictionary(Of String, String)
         For Each pair In body.Split("&"c).Where(Function(p) p.Contains("="))
