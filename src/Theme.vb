@@ -331,12 +331,19 @@ Public Class NSContextMenu
         MyBase.Dispose(disposing)
     End Sub
 
-    ' Mono hands no key to a control's ContextMenuStrip: the shortcut keys of its items are done here.
+    ' Mono hands no key to a control's ContextMenuStrip: the shortcut keys of its items are done here, for the control
+    ' that has the focus. The key may come with no window (then the active form's) or with a container's window.
     Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
         Const WM_KEYDOWN As Integer = &H100, WM_SYSKEYDOWN As Integer = &H104
         If m.Msg <> WM_KEYDOWN AndAlso m.Msg <> WM_SYSKEYDOWN Then Return False
-        Dim target = Control.FromHandle(m.HWnd)
-        If target Is Nothing OrElse target.ContextMenuStrip IsNot Me Then Return False
+        Dim target = If(Control.FromHandle(m.HWnd), Form.ActiveForm)
+        While TypeOf target Is ContainerControl AndAlso CType(target, ContainerControl).ActiveControl IsNot Nothing
+            target = CType(target, ContainerControl).ActiveControl
+        End While
+        While target IsNot Nothing AndAlso target.ContextMenuStrip IsNot Me
+            target = target.Parent
+        End While
+        If target Is Nothing Then Return False
         Dim pressed = CType(m.WParam.ToInt32(), Keys) Or Control.ModifierKeys
         For Each item In Items.OfType(Of ToolStripMenuItem)()
             If item.ShortcutKeys = pressed AndAlso item.Enabled Then
